@@ -55,6 +55,30 @@ Public Module Ortam
         Return tablo
     End Function
 
+    ''' <summary>
+    ''' Writes rows straight into the database, with @p0, @p1 … for the values.
+    ''' </summary>
+    Public Sub Yaz(sql As String, ParamArray degerler As Object())
+        SunucuBaslat()
+        Using baglan As New SqlClient.SqlConnection(Baglanti), komut As New SqlClient.SqlCommand(sql, baglan)
+            For i As Integer = 0 To degerler.Length - 1
+                komut.Parameters.AddWithValue("@p" & i, degerler(i))
+            Next
+            baglan.Open()
+            komut.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Double-clicks a data row of the grid.
+    ''' </summary>
+    Public Sub CiftTikla(grid As DevExpress.XtraGrid.GridControl, satir As Integer)
+        Dim liste = CType(grid.Controls(0), DataGridView)
+        liste.CurrentCell = liste.Rows(satir).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(liste, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     Public Function Bul(Of T As Control)(form As Form, ad As String) As T
         Return CType(form.Controls.Find(ad, True).Single(), T)
     End Function
