@@ -28,7 +28,6 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
-         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),
          Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=OBREDEX_IK;User ID=sa;Password=SelleRen;Encrypt=False")>
         Public ReadOnly Property Baglanti() As String
             Get
