@@ -182,7 +182,7 @@ Partial Public Class FrmGenelTanimlar
                     sorgu.Transaction = Tran
                     Try
                         ' Deletes by ID, which GridControl4_DoubleClick copies into txtServisId.
-                        sorgu.CommandText = "DELETE FROM " & Islemler.IKName & "..TIK_TANSERVIISLER WHERE ID=@ID"
+                        sorgu.CommandText = "DELETE FROM " & Islemler.IKName & "..TIK_TANSERVISLER WHERE ID=@ID"
                         sorgu.Parameters.Clear()
                         sorgu.Parameters.AddWithValue("@ID", id)
                         sorgu.ExecuteNonQuery()
