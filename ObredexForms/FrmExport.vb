@@ -15,7 +15,7 @@ Public Class FrmExport
         Me.View = view
         Text = baslik
         FormBorderStyle = FormBorderStyle.FixedDialog
-        StartPosition = FormStartPosition.CenterParent
+        StartPosition = FormStartPosition.CenterScreen
         MinimizeBox = False
         MaximizeBox = False
         ClientSize = New Size(440, 90)
