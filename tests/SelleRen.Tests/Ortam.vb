@@ -137,7 +137,12 @@ Public Module Ortam
     ''' A message box step: presses the button that gives this answer.
     ''' </summary>
     Public Function Cevap(sonuc As DialogResult) As Action(Of Form)
-        Return Sub(f) f.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = sonuc OrElse b.Text = sonuc.ToString()).PerformClick()
+        Return Sub(f)
+                   Dim dugmeler = f.Controls.OfType(Of Button)()
+                   ' A box without that answer gets its first button, so the test fails instead of hanging.
+                   Dim dugme = If(dugmeler.FirstOrDefault(Function(b) b.DialogResult = sonuc OrElse b.Text = sonuc.ToString()), dugmeler.First())
+                   dugme.PerformClick()
+               End Sub
     End Function
 
     ''' <summary>
