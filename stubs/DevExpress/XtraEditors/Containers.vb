@@ -3,24 +3,16 @@ Imports System.ComponentModel
 Imports DevExpress.XtraBars
 
 Namespace DevExpress.XtraEditors
-    ''' <summary>A Form; IconOptions.Image sets its icon, and its BarManagers get its keys for their shortcuts.</summary>
+    ''' <summary>A Form; IconOptions.Image sets its icon.</summary>
     Public Class XtraForm
         Inherits Form
         Public ReadOnly Property IconOptions As New FormIconOptions(Me)
-        Friend ReadOnly BarManagers As New List(Of BarManager)
 
         ''' <summary>Without a window manager (Xvfb) Mono does not maximize, so a Maximized form takes the screen itself.</summary>
         Protected Overrides Sub OnLoad(e As EventArgs)
             If WindowState = FormWindowState.Maximized Then Bounds = Screen.FromControl(Me).WorkingArea
             MyBase.OnLoad(e)
         End Sub
-
-        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-            For Each m In BarManagers
-                If m.ProcessShortcut(keyData) Then Return True
-            Next
-            Return MyBase.ProcessCmdKey(msg, keyData)
-        End Function
     End Class
 
     Public Class FormIconOptions
