@@ -1,6 +1,5 @@
 ' Stands in for DevExpress XtraForm, LabelControl, GroupControl, PanelControl and XtraTab, on Form, Label, Panel and TabControl.
 Imports System.ComponentModel
-Imports DevExpress.XtraBars
 
 Namespace DevExpress.XtraEditors
     ''' <summary>A Form; IconOptions.Image sets its icon.</summary>
