@@ -228,7 +228,7 @@ Namespace DevExpress.XtraEditors
         Protected Sub OpenPopup(c As Control)
             ClosePopup()
             _popup = New ToolStripDropDown With {.Padding = Padding.Empty}
-            _popup.Items.Add(New ToolStripControlHost(c) With {.Font = c.Font, .Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size})
+            _popup.Items.Add(New ToolStripControlHost(c) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size})
             _popup.Show(Me, New Point(0, Height))
             c.Focus()
         End Sub
@@ -295,7 +295,8 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Sub ShowPopup()
-            Dim cal As New MonthCalendar With {.Font = Font, .MaxSelectionCount = 1, .ShowToday = Properties.ShowToday}
+            ' Mono's calendar draws no days in a small font: it takes the menus' font.
+            Dim cal As New MonthCalendar With {.Font = SystemFonts.MenuFont, .MaxSelectionCount = 1, .ShowToday = Properties.ShowToday}
             If TypeOf EditValue Is Date Then cal.SetDate(CDate(EditValue))
             cal.Size = cal.SingleMonthSize
             AddHandler cal.DateSelected, Sub(s, e)
