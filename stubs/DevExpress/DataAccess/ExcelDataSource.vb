@@ -1,6 +1,6 @@
 ' Stands in for DevExpress.DataAccess.Excel: an .xlsx worksheet read with MiniExcel into rows typed by a schema.
-Imports System.Collections.ObjectModel
 Imports System.ComponentModel
+Imports DevExpress.Utils
 Imports MiniExcelLibs
 
 Namespace DevExpress.DataAccess.Excel
@@ -9,13 +9,6 @@ Namespace DevExpress.DataAccess.Excel
         ''' <summary>The header of the worksheet column (Name when empty).</summary>
         Public Property OriginalName As String = ""
         Public Property Type As Type = GetType(String)
-    End Class
-
-    Public Class FieldInfoList
-        Inherits Collection(Of FieldInfo)
-        Public Sub AddRange(fields As FieldInfo())
-            For Each f In fields : Add(f) : Next
-        End Sub
     End Class
 
     Public Class ExcelWorksheetSettings
@@ -47,7 +40,7 @@ Namespace DevExpress.DataAccess.Excel
         ''' <summary>Kept only.</summary>
         Public Property ResultSchemaSerializable As String
         Public Property SourceOptions As New ExcelSourceOptions
-        Public ReadOnly Property Schema As New FieldInfoList
+        Public ReadOnly Property Schema As New RangeCollection(Of FieldInfo)
 
         Public Sub Fill()
             Dim ws = SourceOptions.ImportSettings

@@ -24,6 +24,14 @@ Namespace DevExpress.Utils
         [Default]
     End Enum
 
+    ''' <summary>A list the designers fill with AddRange.</summary>
+    Public Class RangeCollection(Of T)
+        Inherits ObjectModel.Collection(Of T)
+        Public Sub AddRange(items As T())
+            For Each i In items : Add(i) : Next
+        End Sub
+    End Class
+
     Public Class KeyShortcut
         Public ReadOnly Property Key As Keys
         Public Sub New(key As Keys)

@@ -64,10 +64,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class EditorButtonCollection
-        Inherits Collection(Of EditorButton)
-        Public Sub AddRange(buttons As EditorButton())
-            For Each b In buttons : Add(b) : Next
-        End Sub
+        Inherits RangeCollection(Of EditorButton)
         Protected Overrides Sub InsertItem(index As Integer, item As EditorButton)
             item.Owner = Me
             MyBase.InsertItem(index, item)
@@ -98,13 +95,6 @@ Namespace DevExpress.XtraEditors.Controls
                        visible As Boolean, alignment As HorzAlignment, sortOrder As DevExpress.Data.ColumnSortOrder, allowSort As DefaultBoolean)
             Me.New(fieldName, caption)
             Me.Width = width : Me.Visible = visible
-        End Sub
-    End Class
-
-    Public Class LookUpColumnInfoCollection
-        Inherits Collection(Of LookUpColumnInfo)
-        Public Sub AddRange(columns As LookUpColumnInfo())
-            For Each c In columns : Add(c) : Next
         End Sub
     End Class
 

@@ -102,7 +102,7 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemButtonEdit
         Private _source As Object
         Private _value As String = "", _display As String = "", _null As String = ""
-        Public ReadOnly Property Columns As New LookUpColumnInfoCollection
+        Public ReadOnly Property Columns As New RangeCollection(Of LookUpColumnInfo)
 
         Public Property DataSource As Object
             Get

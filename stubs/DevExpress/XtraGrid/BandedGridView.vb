@@ -21,18 +21,11 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
         Public ReadOnly Property Columns As New Collection(Of BandedGridColumn)
     End Class
 
-    Public Class GridBandCollection
-        Inherits Collection(Of GridBand)
-        Public Sub AddRange(bands As GridBand())
-            For Each b In bands : Add(b) : Next
-        End Sub
-    End Class
-
     ''' <summary>Shows the visible bands in order, each with its visible columns, and paints band captions above them.</summary>
     Public Class BandedGridView
         Inherits GridView
         Private Const BandHeight As Integer = 22
-        Public ReadOnly Property Bands As New GridBandCollection
+        Public ReadOnly Property Bands As New RangeCollection(Of GridBand)
 
         Private ReadOnly Property ShownBands As IEnumerable(Of GridBand)
             Get

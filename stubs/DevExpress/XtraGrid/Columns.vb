@@ -1,5 +1,4 @@
 ' Stands in for DevExpress.XtraGrid.Columns: grid columns (field, caption, order, width, editor, formats).
-Imports System.Collections.ObjectModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraGrid.Views.Grid
@@ -112,15 +111,11 @@ Namespace DevExpress.XtraGrid.Columns
     End Class
 
     Public Class GridColumnCollection
-        Inherits Collection(Of GridColumn)
+        Inherits RangeCollection(Of GridColumn)
         Private ReadOnly _view As GridView
 
         Friend Sub New(view As GridView)
             _view = view
-        End Sub
-
-        Public Sub AddRange(columns As GridColumn())
-            For Each c In columns : Add(c) : Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As GridColumn)

@@ -1,6 +1,6 @@
 ' Stands in for DevExpress.XtraGrid.GridControl: a control around one WinForms DataGridView that its MainView drives.
-Imports System.Collections.ObjectModel
 Imports System.ComponentModel
+Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraGrid.Views.Base
 
@@ -20,7 +20,7 @@ Namespace DevExpress.XtraGrid
 
         Public ReadOnly Property EmbeddedNavigator As New GridControlNavigator
         Public ReadOnly Property RepositoryItems As New List(Of RepositoryItem)
-        Public ReadOnly Property ViewCollection As New ViewCollection
+        Public ReadOnly Property ViewCollection As New RangeCollection(Of BaseView)
         Public Property MenuManager As Object
 
         Public Sub New()
@@ -64,10 +64,4 @@ Namespace DevExpress.XtraGrid
         Public Property Margin As Padding
     End Class
 
-    Public Class ViewCollection
-        Inherits Collection(Of BaseView)
-        Public Sub AddRange(views As BaseView())
-            For Each v In views : Add(v) : Next
-        End Sub
-    End Class
 End Namespace
