@@ -1,3 +1,4 @@
+Imports DevExpress.XtraGrid.Views.BandedGrid
 Imports DevExpress.XtraGrid.Views.Grid
 Imports MiniExcelLibs
 
@@ -41,11 +42,14 @@ Public Class FrmExport
             Dim kolonlar = View.VisibleColumns.ToList()
             Dim tablo As New DataTable
             For Each kolon In kolonlar
-                Dim ad As String = kolon.GetCaption()
+                ' A banded list's column is named after its band too, as the list shows it under the band.
+                Dim bant = TryCast(kolon, BandedGridColumn)?.OwnerBand
+                Dim baslik As String = If(bant Is Nothing, "", bant.Caption & " ") & kolon.GetCaption()
+                Dim ad As String = baslik
                 Dim sira As Integer = 1
                 While tablo.Columns.Contains(ad)
                     sira += 1
-                    ad = kolon.GetCaption() & " " & sira
+                    ad = baslik & " " & sira
                 End While
                 tablo.Columns.Add(ad)
             Next

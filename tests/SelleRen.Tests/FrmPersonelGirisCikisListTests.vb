@@ -79,15 +79,7 @@ Public Class FrmPersonelGirisCikisListTests
         Dim f = FormAc(Ad)
         Try
             Listele(f, "09", "2032")
-            Dim mesajlar = Diyalog(Sub() Tikla(f, "btnDisaVer"),
-                Sub(d)
-                    d.Controls.Find("txtDosya", True).Single().Text = dosya
-                    ' Pressed once this step is over, so that the next step can answer its message.
-                    d.BeginInvoke(New Action(AddressOf CType(d.Controls.Find("btnKaydet", True).Single(), Button).PerformClick))
-                End Sub,
-                Cevap(DialogResult.OK))
-            Assert.Equal({"Liste dışa verildi: " & dosya}, mesajlar)
-            Dim satirlar = MiniExcelLibs.MiniExcel.Query(dosya, useHeaderRow:=True).Cast(Of IDictionary(Of String, Object)).ToList()
+            Dim satirlar = DisaVer(f, "btnDisaVer", dosya)
             Assert.Equal({"Personel", "Tarih", "Giriş Saati", "Çıkış Saati", "Çalışma Süresi", "Fazla Mesai", "Pazar Mesai", "Resmi Tatil",
                           "Yıllık İzin", "Mazeret", "Rapor", "Devamsızlık", "Durum", "Gün"}, satirlar(0).Keys)
             Assert.Equal({"Ahmet Yılmaz | 1.09.2032 | 08:00 | Unchecked | Checked", "Mehmet Kaya | 2.09.2032 | 08:00 | Checked | Unchecked"},

@@ -55,6 +55,12 @@ Public Class FrmPuantajTests
                          {ayse("PKNO"), ayse("SUBE"), ayse("GUN"), ayse("RAPOR"), ayse("CALISILANGUN"), ayse("CALISMASURE"), ayse("FAZLAMESAISURE"), ayse("MAZERETSURE"), ayse("DEVAMSIZLIKSURE")})
             Assert.Equal({-75L, -1L, -15L}, {CLng(veri!FAZLAMESAISONUC), CLng(veri!FAZLAMESAISONUCSAAT), CLng(veri!FAZLAMESAISONUCDAKIKA)})
             Assert.Equal("-1:-15", veri!FAZLAMESAISONUCSURE)
+
+            ' Dışa Ver names a column after its band as well, so that every "Süre" can be told apart.
+            Dim satirlar = DisaVer(form, "BarButtonItem2", IO.Path.Combine(Klasor, "puantaj.xlsx"))
+            Assert.Equal({"Calışma Süreleri Süre", "Yıllık İzin Süreleri Süre", "Resmi Tatil Süreleri Süre", "Fazla Mesai Süreleri Süre",
+                          "Pazar Çalışma Süreleri Süre", "Devamsızlık Süreleri Süre", "Mazeret Süreleri Süre"}, satirlar(0).Keys.Where(Function(k) k.EndsWith("Süreleri Süre")))
+            Assert.Equal({"Ahmet Yılmaz", "21:50", "2:15"}, {satirlar(0)("Personel Bilgileri PK No"), satirlar(0)("Calışma Süreleri Süre"), satirlar(0)("Fazla Mesai Süreleri Süre")})
         Finally
             form.Close()
         End Try

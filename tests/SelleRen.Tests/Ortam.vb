@@ -134,6 +134,22 @@ Public Module Ortam
     End Function
 
     ''' <summary>
+    ''' Presses the form's export button, writes the list to the file in the export dialog and gives
+    ''' back the file's rows by header.
+    ''' </summary>
+    Public Function DisaVer(form As Form, dugme As String, dosya As String) As List(Of IDictionary(Of String, Object))
+        Dim mesajlar = Diyalog(Sub() Tikla(form, dugme),
+            Sub(d)
+                d.Controls.Find("txtDosya", True).Single().Text = dosya
+                ' Pressed once this step is over, so that the next step can answer its message.
+                d.BeginInvoke(New Action(AddressOf CType(d.Controls.Find("btnKaydet", True).Single(), Button).PerformClick))
+            End Sub,
+            Cevap(DialogResult.OK))
+        Assert.Equal({"Liste dışa verildi: " & dosya}, mesajlar)
+        Return MiniExcelLibs.MiniExcel.Query(dosya, useHeaderRow:=True).Cast(Of IDictionary(Of String, Object)).ToList()
+    End Function
+
+    ''' <summary>
     ''' A message box step: presses the button that gives this answer.
     ''' </summary>
     Public Function Cevap(sonuc As DialogResult) As Action(Of Form)

@@ -7,6 +7,13 @@ Imports DevExpress.XtraGrid.Views.Grid
 Namespace DevExpress.XtraGrid.Views.BandedGrid
     Public Class BandedGridColumn
         Inherits GridColumn
+
+        ''' <summary>The band of the view that holds this column, or Nothing.</summary>
+        Public ReadOnly Property OwnerBand As GridBand
+            Get
+                Return TryCast(View, BandedGridView)?.Bands.FirstOrDefault(Function(b) b.Columns.Contains(Me))
+            End Get
+        End Property
     End Class
 
     Public Class GridBand
