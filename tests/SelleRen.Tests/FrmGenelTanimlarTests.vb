@@ -177,6 +177,25 @@ Public Class FrmGenelTanimlarTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Escape_closes_an_open_drop_down_first_and_then_the_form()
+        Dim f = Ac()
+        Try
+            Sec(f, "tabBordro")
+            Bul(Of TextEdit)(f, "txtBordroAlanAdi").Text = "Gece Zammı"
+            Dim dugme = Bul(Of ComboBoxEdit)(f, "cmbBordroAlanTuru").Controls.OfType(Of Button)().Single()
+            Dim yer = dugme.PointToScreen(New Point(dugme.Width \ 2, dugme.Height \ 2))
+            Xdotool($"mousemove {yer.X} {yer.Y} click 1")
+            Xdotool("key Escape")
+            Assert.False(f.IsDisposed)
+            Assert.Equal("Gece Zammı", Bul(Of TextEdit)(f, "txtBordroAlanAdi").Text)
+            Xdotool("key Escape")
+            Assert.True(f.IsDisposed)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' One tab's job: type a record and save it, load it back with a double-click, Yeni clears it,
     ''' load it again, change it and save (an update of the same row), then delete it; the grid

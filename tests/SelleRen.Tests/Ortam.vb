@@ -102,6 +102,18 @@ Public Module Ortam
     End Sub
 
     ''' <summary>
+    ''' Moves, clicks and presses keys on the X display as the user's mouse and keyboard do (an
+    ''' xdotool command line), and lets the program take what it gets.
+    ''' </summary>
+    Public Sub Xdotool(komut As String)
+        Process.Start("xdotool", komut).WaitForExit()
+        Dim son = Date.Now.AddMilliseconds(300)
+        While Date.Now < son
+            Application.DoEvents()
+        End While
+    End Sub
+
+    ''' <summary>
     ''' Runs the action and hands each dialog it opens, in order, to the next step; gives back the
     ''' text of every message box met.
     ''' </summary>

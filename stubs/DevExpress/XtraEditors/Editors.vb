@@ -231,6 +231,9 @@ Namespace DevExpress.XtraEditors
             _popup.Items.Add(New ToolStripControlHost(c) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size})
             _popup.Show(Me, New Point(0, Height))
             c.Focus()
+            AddHandler c.KeyDown, Sub(s, e)
+                                      If e.KeyCode = Keys.Escape Then ClosePopup()
+                                  End Sub
         End Sub
 
         Protected Sub ClosePopup()
