@@ -420,7 +420,7 @@ Partial Class FrmImport
         '
         Me.GridColumn16.Caption = "1/1"
         Me.GridColumn16.ColumnEdit = Me.RepositoryItemTimeEdit1
-        Me.GridColumn16.FieldName = "1/1"
+        Me.GridColumn16.FieldName = "Column18"
         Me.GridColumn16.Name = "GridColumn16"
         Me.GridColumn16.Visible = True
         Me.GridColumn16.VisibleIndex = 14
@@ -480,7 +480,7 @@ Partial Class FrmImport
         '
         Me.GridColumn22.Caption = "Geç.Ceza"
         Me.GridColumn22.ColumnEdit = Me.RepositoryItemTimeEdit1
-        Me.GridColumn22.FieldName = "GeçCeza"
+        Me.GridColumn22.FieldName = "Geç Ceza"
         Me.GridColumn22.Name = "GridColumn22"
         Me.GridColumn22.Visible = True
         Me.GridColumn22.VisibleIndex = 20

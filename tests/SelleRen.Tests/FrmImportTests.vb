@@ -6,7 +6,7 @@ Imports MiniExcelLibs
 ''' writes its rows into TIK_PUANTAJ. Each test has its own month of 2031.
 ''' </summary>
 Public Class FrmImportTests
-    Private Shared ReadOnly Basliklar As String() = {"PKNO", "TARIH", "GIRIS", "CIKIS", "NÇ", "FAZLA", "PAZAR", "RESMİ", "YILLIK", "EKSIKSAAT", "MAZERET", "RAPOR", "DEVAMSIZ", "Durum", "Gün"}
+    Private Shared ReadOnly Basliklar As String() = {"PKNO", "TARIH", "GIRIS", "CIKIS", "NÇ", "FAZLA", "PAZAR", "RESMİ", "YILLIK", "EKSIKSAAT", "MAZERET", "RAPOR", "DEVAMSIZ", "Durum", "Gün", "Column18", "Geç Ceza"}
 
     ''' <summary>Makes the .xlsx (a value a row, in Basliklar order) and imports it through İçeri Aktar.</summary>
     Private Shared Function Aktar(ParamArray satirlar As Object()()) As Form
@@ -30,7 +30,7 @@ Public Class FrmImportTests
     <Fact>
     Public Sub Iceri_Aktar_shows_names_and_weekends_and_Kaydet_writes_every_row()
         ' 3 January 2031 is a Friday.
-        Dim form = Aktar({"1001", #1/3/2031#, "08:00", "17:00", "08:00", "01:00", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, "1"},
+        Dim form = Aktar({"1001", #1/3/2031#, "08:00", "17:00", "08:00", "01:00", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, "1", "00:10", "00:20"},
                          {"1002", #1/4/2031#, "09:00", "13:00", "04:00"},
                          {"1003", #1/5/2031#, "10:00", "14:00", "04:00"},
                          {"1001", #1/6/2031#, "08:30", "18:00", "09:30"})
@@ -41,6 +41,7 @@ Public Class FrmImportTests
             Assert.Equal(4, g.Rows.Count)
             Assert.Equal({"1001 Ahmet Yılmaz", "1002 Ayşe Demir", "1003 Mehmet Kaya", "1001 Ahmet Yılmaz"},
                          g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("colPkNo").FormattedValue)))
+            Assert.Equal({"00:10", "00:20"}, {g.Rows(0).Cells("GridColumn16").Value, g.Rows(0).Cells("GridColumn22").Value})
             ' What the grid shows in the date cells: Saturday and Sunday red, Monday not (row 0 is the focused one).
             Dim tarih = g.Columns("colTarih").Index
             Using resim As New Bitmap(g.Width, g.Height)
