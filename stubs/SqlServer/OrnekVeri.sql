@@ -1,6 +1,6 @@
 -- Sample data for runs against the SQL Server stand-in: personnel and a branch (SIRDURUM set),
 -- which this program has no screen for.
-INSERT INTO OBREDEX_IK..TIK_TANSIRKET (SIRAD, SIRIL, SIRDURUM) VALUES ('Merkez Şube', 'İstanbul', '1')
+INSERT INTO OBREDEX_IK..TIK_TANSIRKET (SIRAD, SIRADRES, SIRIL, SIRILCE, SIRTEL, SIRFAKS, SIRVERHESNO, SIRDURUM) VALUES ('Merkez Şube', '', 'İstanbul', '', '', '', '', '1')
 GO
 INSERT INTO OBREDEX_IK..TIK_PERSONEL (PERPKNO, PERADI, PERSOYAD, PERCALISTIGISUBE) VALUES ('1001', 'Ahmet', 'Yılmaz', 1)
 INSERT INTO OBREDEX_IK..TIK_PERSONEL (PERPKNO, PERADI, PERSOYAD, PERCALISTIGISUBE) VALUES ('1002', 'Ayşe', 'Demir', 1)

@@ -41,7 +41,14 @@ Public Class FrmGenelTanimlarTests
         Sekme("tabFirma", "GridControl6", "TIK_TANSIRKET", "SIRID",
               {"txtFirmaAdi", "Yıldız Tekstil", "txtFirmaAdres", "Atatürk Cad. 5", "txtFirmaIl", "Bursa", "txtFirmaIlce", "Nilüfer",
                "txtFirmaTelefon", "02241234567", "txtFirmaFax", "02241234568", "txtFirmaVergiNo", "9876543210"}, k,
-              {"txtFirmaTelefon", "02249990000"}, k.Replace("02241234567", "02249990000"))
+              {"txtFirmaTelefon", "02249990000"}, k.Replace("02241234567", "02249990000"),
+              Sub(f, r)
+                  ' The sample branch after a full firm: each of its own (empty) fields replaces the firm's.
+                  Dim g = Bul(Of GridControl)(f, "GridControl6")
+                  CiftTikla(g, Satir(g, "SIRAD='Merkez Şube'"))
+                  Assert.Equal({"Merkez Şube", "", "İstanbul", "", "", "", ""},
+                               {"txtFirmaAdi", "txtFirmaAdres", "txtFirmaIl", "txtFirmaIlce", "txtFirmaTelefon", "txtFirmaFax", "txtFirmaVergiNo"}.Select(Function(n) Bul(Of TextEdit)(f, n).Text))
+              End Sub)
     End Sub
 
     <Fact>
