@@ -28,8 +28,8 @@ Partial Public Class FrmGenelTanimlar
 
     ''' <summary>
     ''' Runs once when the form loads. It fills the lists first, then restores each grid's saved
-    ''' layout, then applies the shared list settings. Any exception is caught without a message, so
-    ''' a failure in one step leaves every later step in this block undone.
+    ''' layout, then applies the shared list settings. Any exception is shown, and a failure in one
+    ''' step leaves every later step in this block undone.
     ''' </summary>
     Private Sub FrmCalismaGruplari_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
@@ -79,6 +79,7 @@ Partial Public Class FrmGenelTanimlar
             V9.ListeAyar(50, True)
 
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -18,9 +18,9 @@ Partial Public Class FrmGenelTanimlar
         Try
             ' Each branch compares the selected page's Name with that page's own Name, so renaming
             ' a page in the designer keeps the match. A page with no branch does nothing. Anything
-            ' thrown outside the inner Try blocks ends in the outer Catch with no message. That
-            ' includes a missing selected page, a connection that will not open, or a transaction
-            ' that cannot begin.
+            ' thrown outside the inner Try blocks ends in the outer Catch, which shows the error.
+            ' That includes a missing selected page, a connection that will not open, or a
+            ' transaction that cannot begin.
             Dim tabName As String = XtraTabControl1.SelectedTabPage.Name
             If tabName = tabDepartman.Name Then
                 ' A name made only of spaces counts as empty. The check runs before the
@@ -640,6 +640,7 @@ Partial Public Class FrmGenelTanimlar
                 End Try
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -15,8 +15,7 @@ Partial Public Class FrmGenelTanimlar
             Select Case sayfaadi
                 Case tabDepartman.Name
                     ' An empty box gives 0. Text that is not a whole number fails the conversion
-                    ' to Integer and ends up in the empty outer Catch, so the user sees no
-                    ' message.
+                    ' to Integer and ends up in the outer Catch, which shows the error.
                     Dim id As Integer = If(txtDepartmanId.Text.Trim = "", 0, txtDepartmanId.Text.Trim)
                     ' An id of 0 means no row was picked or the box was cleared, so nothing is
                     ' deleted.
@@ -436,6 +435,7 @@ Partial Public Class FrmGenelTanimlar
                     End Try
             End Select
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     ''' <summary>
@@ -447,7 +447,7 @@ Partial Public Class FrmGenelTanimlar
             ' TANDEPID fills the id that btnSil uses in its WHERE clause, so both must name the
             ' same key column.
             txtDepartmanId.Text = GridViewDepartman.GetFocusedRowCellValue("TANDEPID")
-            txtDepartmanAdi.Text = GridViewDepartman.GetFocusedRowCellValue("TANDEPACIK")
+            txtDepartmanAdi.Text = GridViewDepartman.GetFocusedRowCellValue("TANDEPACIK") & ""
         Catch ex As Exception
         End Try
     End Sub
@@ -456,44 +456,43 @@ Partial Public Class FrmGenelTanimlar
         Try
             ' ID must be the same column that btnSil deletes by for this tab.
             txtAltDepartmanId.Text = GridViewAltDepartman.GetFocusedRowCellValue("ID")
-            txtAltDepartmanAdi.Text = GridViewAltDepartman.GetFocusedRowCellValue("ADI")
+            txtAltDepartmanAdi.Text = GridViewAltDepartman.GetFocusedRowCellValue("ADI") & ""
         Catch ex As Exception
         End Try
     End Sub
     Private Sub GridControl3_DoubleClick(sender As Object, e As EventArgs) Handles GridControl3.DoubleClick
         Try
             txtGorevId.Text = GridViewGorevler.GetFocusedRowCellValue("ID")
-            txtGorevAdi.Text = GridViewGorevler.GetFocusedRowCellValue("ADI")
+            txtGorevAdi.Text = GridViewGorevler.GetFocusedRowCellValue("ADI") & ""
         Catch ex As Exception
         End Try
     End Sub
     Private Sub GridControl4_DoubleClick(sender As Object, e As EventArgs) Handles GridControl4.DoubleClick
         Try
             txtServisId.Text = GridViewServisler.GetFocusedRowCellValue("ID")
-            txtServisAdı.Text = GridViewServisler.GetFocusedRowCellValue("ADI")
+            txtServisAdı.Text = GridViewServisler.GetFocusedRowCellValue("ADI") & ""
         Catch ex As Exception
         End Try
     End Sub
     Private Sub GridControl5_DoubleClick(sender As Object, e As EventArgs) Handles GridControl5.DoubleClick
         Try
             txtDurumId.Text = GridViewDurumlar.GetFocusedRowCellValue("ID")
-            txtDurumAdi.Text = GridViewDurumlar.GetFocusedRowCellValue("ADI")
+            txtDurumAdi.Text = GridViewDurumlar.GetFocusedRowCellValue("ADI") & ""
         Catch ex As Exception
         End Try
     End Sub
     Private Sub GridControl6_DoubleClick(sender As Object, e As EventArgs) Handles GridControl6.DoubleClick
         Try
-            ' Each assignment converts an Object to String. A DBNull cell throws, the empty Catch
-            ' stops the copy, and every later field keeps the previous row's value. For example,
-            ' an empty SIRADRES leaves Il, Ilce, Telefon, Fax and VergiNo unchanged.
+            ' Each cell is joined to "" before it goes into its box, so an empty (DBNull) cell
+            ' empties the box instead of throwing and leaving the later fields at the previous row.
             txtFirmaId.Text = GridViewFirma.GetFocusedRowCellValue("SIRID")
-            txtFirmaAdi.Text = GridViewFirma.GetFocusedRowCellValue("SIRAD")
-            txtFirmaAdres.Text = GridViewFirma.GetFocusedRowCellValue("SIRADRES")
-            txtFirmaIl.Text = GridViewFirma.GetFocusedRowCellValue("SIRIL")
-            txtFirmaIlce.Text = GridViewFirma.GetFocusedRowCellValue("SIRILCE")
-            txtFirmaTelefon.Text = GridViewFirma.GetFocusedRowCellValue("SIRTEL")
-            txtFirmaFax.Text = GridViewFirma.GetFocusedRowCellValue("SIRFAKS")
-            txtFirmaVergiNo.Text = GridViewFirma.GetFocusedRowCellValue("SIRVERHESNO")
+            txtFirmaAdi.Text = GridViewFirma.GetFocusedRowCellValue("SIRAD") & ""
+            txtFirmaAdres.Text = GridViewFirma.GetFocusedRowCellValue("SIRADRES") & ""
+            txtFirmaIl.Text = GridViewFirma.GetFocusedRowCellValue("SIRIL") & ""
+            txtFirmaIlce.Text = GridViewFirma.GetFocusedRowCellValue("SIRILCE") & ""
+            txtFirmaTelefon.Text = GridViewFirma.GetFocusedRowCellValue("SIRTEL") & ""
+            txtFirmaFax.Text = GridViewFirma.GetFocusedRowCellValue("SIRFAKS") & ""
+            txtFirmaVergiNo.Text = GridViewFirma.GetFocusedRowCellValue("SIRVERHESNO") & ""
         Catch ex As Exception
         End Try
     End Sub

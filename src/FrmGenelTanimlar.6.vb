@@ -7,16 +7,15 @@ Partial Public Class FrmGenelTanimlar
 
     'Bordro Alan Tanımlama
     Private Sub GridControl7_DoubleClick(sender As Object, e As EventArgs) Handles GridControl7.DoubleClick
-        ' Assignments run in order; if one cell fails to convert, the catch stops the rest and
-        ' fields already set keep the new row's values.
+        ' An empty cell gives an empty box (or an unticked check), so every field takes this row.
         Try
             txtBordroAlanId.Text = GridViewBordro.GetFocusedRowCellValue("ALANID")
-            txtBordroAlanAdi.Text = GridViewBordro.GetFocusedRowCellValue("ALANADI")
-            txtBordroKisaAdi.Text = GridViewBordro.GetFocusedRowCellValue("KISAADI")
-            cmbBordroAlanTuru.Text = GridViewBordro.GetFocusedRowCellValue("ALANTURU")
+            txtBordroAlanAdi.Text = GridViewBordro.GetFocusedRowCellValue("ALANADI") & ""
+            txtBordroKisaAdi.Text = GridViewBordro.GetFocusedRowCellValue("KISAADI") & ""
+            cmbBordroAlanTuru.Text = GridViewBordro.GetFocusedRowCellValue("ALANTURU") & ""
             txtKatsayi.EditValue = GridViewBordro.GetFocusedRowCellValue("KATSAYI")
-            cmbAlan.Text = GridViewBordro.GetFocusedRowCellValue("ALAN")
-            txtKisisel.Checked = GridViewBordro.GetFocusedRowCellValue("KISISELBORDRODAGOSTER")
+            cmbAlan.Text = GridViewBordro.GetFocusedRowCellValue("ALAN") & ""
+            txtKisisel.Checked = Not IsDBNull(GridViewBordro.GetFocusedRowCellValue("KISISELBORDRODAGOSTER")) AndAlso GridViewBordro.GetFocusedRowCellValue("KISISELBORDRODAGOSTER")
         Catch ex As Exception
 
         End Try
@@ -25,16 +24,16 @@ Partial Public Class FrmGenelTanimlar
     'Dönem Tanımlama
     Private Sub GridControl8_DoubleClick(sender As Object, e As EventArgs) Handles GridControl8.DoubleClick
         Try
-            txtDonemAdi.Text = GridViewDonem.GetFocusedRowCellValue("ADI")
+            txtDonemAdi.Text = GridViewDonem.GetFocusedRowCellValue("ADI") & ""
             ' GRUBU holds a work group ID, matching the ValueMember set in GetirCalismaGrup, which
             ' must run first for the group name to display.
             txtDonemGrubu.EditValue = GridViewDonem.GetFocusedRowCellValue("GRUBU")
             txtDonemBasTar.EditValue = GridViewDonem.GetFocusedRowCellValue("BASTAR")
             txtDonemBitTar.EditValue = GridViewDonem.GetFocusedRowCellValue("BITTAR")
-            txtDonemCalismaEksigi.Text = GridViewDonem.GetFocusedRowCellValue("CALISMAEKSIGISAAT")
+            txtDonemCalismaEksigi.Text = GridViewDonem.GetFocusedRowCellValue("CALISMAEKSIGISAAT") & ""
             txtDonemCalismaEksigiGun.EditValue = GridViewDonem.GetFocusedRowCellValue("CALISMAEKSIGIGUN")
             txtDonemCikarilacagiAlan.EditValue = GridViewDonem.GetFocusedRowCellValue("CIKARILACAGIALAN")
-            txtDonemCalismaFazlaligi.Text = GridViewDonem.GetFocusedRowCellValue("CALISMAFAZLALIGISAAT")
+            txtDonemCalismaFazlaligi.Text = GridViewDonem.GetFocusedRowCellValue("CALISMAFAZLALIGISAAT") & ""
             txtDonemCalismaFazlaligiGun.EditValue = GridViewDonem.GetFocusedRowCellValue("CALISMAFAZLALIGIGUN")
             txtDonemEklenecegiAlan.EditValue = GridViewDonem.GetFocusedRowCellValue("EKLENECEGIALAN")
             ' The ID is assigned last, so it changes only after every earlier field has loaded.
@@ -48,8 +47,8 @@ Partial Public Class FrmGenelTanimlar
     Private Sub GridControl9_DoubleClick(sender As Object, e As EventArgs) Handles GridControl9.DoubleClick
         Try
             txtKesintiId.Text = GridViewKesinti.GetFocusedRowCellValue("ID")
-            txtKesintiTuru.Text = GridViewKesinti.GetFocusedRowCellValue("TUR")
-            chkHesaplamaDikkat.Checked = GridViewKesinti.GetFocusedRowCellValue("HESDIKKATEAL")
+            txtKesintiTuru.Text = GridViewKesinti.GetFocusedRowCellValue("TUR") & ""
+            chkHesaplamaDikkat.Checked = Not IsDBNull(GridViewKesinti.GetFocusedRowCellValue("HESDIKKATEAL")) AndAlso GridViewKesinti.GetFocusedRowCellValue("HESDIKKATEAL")
         Catch ex As Exception
 
         End Try
@@ -58,16 +57,16 @@ Partial Public Class FrmGenelTanimlar
     'Tatil Tanımlama
     Private Sub GridControl10_DoubleClick(sender As Object, e As EventArgs) Handles GridControl10.DoubleClick
         Try
-            txtTatilAdi.Text = GridViewTatil.GetFocusedRowCellValue("ADI")
-            txtTatilKisaAdi.Text = GridViewTatil.GetFocusedRowCellValue("KISAADI")
+            txtTatilAdi.Text = GridViewTatil.GetFocusedRowCellValue("ADI") & ""
+            txtTatilKisaAdi.Text = GridViewTatil.GetFocusedRowCellValue("KISAADI") & ""
             txtTatilHakedilenSure.EditValue = GridViewTatil.GetFocusedRowCellValue("HAKEDILENSURE")
             ' EKBORDROALANI holds an ALANID, matching this lookup's ValueMember set in
             ' GetirBordro; the name shows only once that data source is loaded.
             txtTatilBordroAlani.EditValue = GridViewTatil.GetFocusedRowCellValue("EKBORDROALANI")
             txtTatilCalismaGun.EditValue = GridViewTatil.GetFocusedRowCellValue("EKLENECEKGUN")
             ' The stored CALHESAPTUR value is used directly as the radio item index, so the order
-            ' of the radio group's items must match the stored values.
-            radioCalismaHesaplamaTuru.SelectedIndex = GridViewTatil.GetFocusedRowCellValue("CALHESAPTUR")
+            ' of the radio group's items must match the stored values. An empty cell selects none.
+            radioCalismaHesaplamaTuru.SelectedIndex = If(IsDBNull(GridViewTatil.GetFocusedRowCellValue("CALHESAPTUR")), -1, GridViewTatil.GetFocusedRowCellValue("CALHESAPTUR"))
             txtTatilId.Text = GridViewTatil.GetFocusedRowCellValue("ID")
         Catch ex As Exception
 

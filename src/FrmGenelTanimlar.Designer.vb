@@ -1853,7 +1853,7 @@ Partial Class FrmGenelTanimlar
         Me.radioCalismaHesaplamaTuru.MenuManager = Me.BarManager1
         Me.radioCalismaHesaplamaTuru.Name = "radioCalismaHesaplamaTuru"
         Me.radioCalismaHesaplamaTuru.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.radioCalismaHesaplamaTuru.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Short), "Çalışmasını görme ve yalınız tatilden doğan hakkını ver"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(2, Short), "Tatilden doğan hakkını ve çalışmasını plana uygun olarak ver"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Tatilden doğan hakkını görme ve yalnızca çalışmasını ver", True, CType(3, Short)), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Eğer çalışmış ise plana uygun olarak tatilinide ver", True, CType(4, Short))})
+        Me.radioCalismaHesaplamaTuru.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Short), "Çalışmasını görme ve yalınız tatilden doğan hakkını ver"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(2, Short), "Tatilden doğan hakkını ve çalışmasını plana uygun olarak ver"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(3, Short), "Tatilden doğan hakkını görme ve yalnızca çalışmasını ver", True, CType(3, Short)), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(4, Short), "Eğer çalışmış ise plana uygun olarak tatilinide ver", True, CType(4, Short))})
         Me.radioCalismaHesaplamaTuru.Size = New System.Drawing.Size(476, 110)
         Me.radioCalismaHesaplamaTuru.TabIndex = 33
         '

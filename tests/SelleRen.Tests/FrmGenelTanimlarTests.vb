@@ -38,6 +38,7 @@ Public Class FrmGenelTanimlarTests
     <Fact>
     Public Sub Firma_tab_saves_loads_updates_and_deletes()
         Dim k = "SIRAD=N'Yıldız Tekstil' AND SIRADRES=N'Atatürk Cad. 5' AND SIRIL='Bursa' AND SIRILCE=N'Nilüfer' AND SIRTEL='02241234567' AND SIRFAKS='02241234568' AND SIRVERHESNO='9876543210'"
+        Yaz("INSERT INTO OBREDEX_IK..TIK_TANSIRKET(SIRAD) VALUES (@p0)", "Adsız Şube")
         Sekme("tabFirma", "GridControl6", "TIK_TANSIRKET", "SIRID",
               {"txtFirmaAdi", "Yıldız Tekstil", "txtFirmaAdres", "Atatürk Cad. 5", "txtFirmaIl", "Bursa", "txtFirmaIlce", "Nilüfer",
                "txtFirmaTelefon", "02241234567", "txtFirmaFax", "02241234568", "txtFirmaVergiNo", "9876543210"}, k,
@@ -48,23 +49,29 @@ Public Class FrmGenelTanimlarTests
                   CiftTikla(g, Satir(g, "SIRAD='Merkez Şube'"))
                   Assert.Equal({"Merkez Şube", "", "İstanbul", "", "", "", ""},
                                {"txtFirmaAdi", "txtFirmaAdres", "txtFirmaIl", "txtFirmaIlce", "txtFirmaTelefon", "txtFirmaFax", "txtFirmaVergiNo"}.Select(Function(n) Bul(Of TextEdit)(f, n).Text))
+                  BosSatir(f, "GridControl6", "SIRAD='Adsız Şube'", "SIRID", "txtFirmaId", {"txtFirmaAdres", "txtFirmaIl", "txtFirmaIlce", "txtFirmaTelefon", "txtFirmaFax", "txtFirmaVergiNo"})
               End Sub)
     End Sub
 
     <Fact>
     Public Sub Bordro_tab_saves_loads_updates_and_deletes()
+        Dim bos = Ekle("TIK_TANBORDRO", "ALANADI", "Boş Alan")
         Dim k = "ALANADI=N'Gece Zammı' AND KISAADI='GZ' AND ALANTURU=N'Bilgi (B)' AND KATSAYI=125 AND ALAN=N'Normal Çalışma' AND KISISELBORDRODAGOSTER=1"
         Sekme("tabBordro", "GridControl7", "TIK_TANBORDRO", "ALANID",
               {"txtBordroAlanAdi", "Gece Zammı", "txtBordroKisaAdi", "GZ", "cmbBordroAlanTuru", "Bilgi (B)", "txtKatsayi", "125",
                "cmbAlan", "Normal Çalışma", "txtKisisel", True}, k,
               {"txtKatsayi", "140", "txtKisisel", False}, k.Replace("125", "140").Replace("GOSTER=1", "GOSTER=0"),
-              Sub(f, r) Assert.Equal(True, r("KISISELBORDRODAGOSTER2")))
+              Sub(f, r)
+                  Assert.Equal(True, r("KISISELBORDRODAGOSTER2"))
+                  BosSatir(f, "GridControl7", $"ALANID={bos}", "ALANID", "txtBordroAlanId", {"txtBordroKisaAdi", "cmbBordroAlanTuru", "cmbAlan"})
+                  Assert.False(Bul(Of CheckEdit)(f, "txtKisisel").Checked)
+              End Sub)
     End Sub
 
     <Fact>
     Public Sub Donem_tab_saves_with_group_and_payroll_lookups_loads_updates_and_deletes()
         Dim grup = Ekle("TIK_TANCALISMAGRUP", "GRUPADI", "Mart Vardiya Grubu"), eksi = Ekle("TIK_TANBORDRO", "ALANADI", "Eksik Mesai Alanı"),
-            arti = Ekle("TIK_TANBORDRO", "ALANADI", "Fazla Mesai Alanı")
+            arti = Ekle("TIK_TANBORDRO", "ALANADI", "Fazla Mesai Alanı"), bos = Ekle("TIK_TANDONEM", "ADI", "Boş Dönem")
         Dim k = $"ADI='Mart 2032' AND GRUBU={grup} AND BASTAR='2032-03-01' AND BITTAR='2032-03-31' AND CALISMAEKSIGISAAT='08:30' AND CALISMAEKSIGIGUN=1" &
                 $" AND CIKARILACAGIALAN={eksi} AND CALISMAFAZLALIGISAAT='04:00' AND CALISMAFAZLALIGIGUN=2 AND EKLENECEGIALAN={arti}"
         Sekme("tabDonem", "GridControl8", "TIK_TANDONEM", "ID",
@@ -76,6 +83,7 @@ Public Class FrmGenelTanimlarTests
                   Assert.Equal("Mart Vardiya Grubu", Bul(Of LookUpEdit)(f, "txtDonemGrubu").Text)
                   Assert.Equal("Eksik Mesai Alanı", Bul(Of LookUpEdit)(f, "txtDonemCikarilacagiAlan").Text)
                   Assert.Equal("Fazla Mesai Alanı", Bul(Of LookUpEdit)(f, "txtDonemEklenecegiAlan").Text)
+                  BosSatir(f, "GridControl8", $"ID={bos}", "ID", "txtDonemId", {"txtDonemCalismaEksigi", "txtDonemCalismaFazlaligi"})
               End Sub)
     End Sub
 
@@ -89,13 +97,17 @@ Public Class FrmGenelTanimlarTests
 
     <Fact>
     Public Sub Tatiller_tab_saves_with_payroll_lookup_loads_updates_and_deletes()
-        Dim alan = Ekle("TIK_TANBORDRO", "ALANADI", "Bayram Mesaisi Alanı")
+        Dim alan = Ekle("TIK_TANBORDRO", "ALANADI", "Bayram Mesaisi Alanı"), bos = Ekle("TIK_TANTATIL", "ADI", "Boş Tatil")
         Dim k = $"ADI=N'Cumhuriyet Bayramı' AND KISAADI='CB' AND HAKEDILENSURE='07:30' AND EKBORDROALANI={alan} AND EKLENECEKGUN=1 AND CALHESAPTUR=3"
         Sekme("tabTatiller", "GridControl10", "TIK_TANTATIL", "ID",
               {"txtTatilAdi", "Cumhuriyet Bayramı", "txtTatilKisaAdi", "CB", "txtTatilHakedilenSure", "07:30", "txtTatilBordroAlani", alan,
                "txtTatilCalismaGun", "1", "radioCalismaHesaplamaTuru", 3}, k,
               {"radioCalismaHesaplamaTuru", 1}, k.Replace("TUR=3", "TUR=1"),
-              Sub(f, r) Assert.Equal("Bayram Mesaisi Alanı", Bul(Of LookUpEdit)(f, "txtTatilBordroAlani").Text))
+              Sub(f, r)
+                  Assert.Equal("Bayram Mesaisi Alanı", Bul(Of LookUpEdit)(f, "txtTatilBordroAlani").Text)
+                  BosSatir(f, "GridControl10", $"ID={bos}", "ID", "txtTatilId", {"txtTatilKisaAdi"})
+                  Assert.Equal(-1, Bul(Of RadioGroup)(f, "radioCalismaHesaplamaTuru").SelectedIndex)
+              End Sub)
     End Sub
 
     <Fact>
@@ -163,6 +175,13 @@ Public Class FrmGenelTanimlarTests
             Gir(f, {"txtDonemGrubu", grup, "txtDonemEklenecegiAlan", alan})
             Assert.Equal({M.AskSave, M.Saved}, Kaydet(f))
             Assert.Equal(1, Say("TIK_TANDONEM", $"ADI='Mayıs 2032' AND GRUBU={grup} AND EKLENECEGIALAN={alan}"))
+            ' With the server out of reach (a port where none listens) the save says why.
+            Dim baglan = CType(f.GetType().GetField("Baglan", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), SqlClient.SqlConnection)
+            baglan.ConnectionString = New SqlClient.SqlConnectionStringBuilder(baglan.ConnectionString) With {.DataSource = "127.0.0.1,1", .ConnectTimeout = 2}.ConnectionString
+            Gir(f, {"txtDonemAdi", "Haziran 2032"})
+            ms = Kaydet(f)
+            Assert.Equal(2, ms.Count)
+            Assert.Equal(M.AskSave, ms(0))
         Finally
             f.Close()
         End Try
@@ -284,6 +303,15 @@ Public Class FrmGenelTanimlarTests
         Dim t = CType(g.DataSource, DataTable)
         Return t.Rows.IndexOf(t.Select(kosul).SingleOrDefault())
     End Function
+
+    ''' <summary>Double-clicks the row that meets the filter, whose cells but its name are empty: the id box
+    ''' takes its key and each named box is emptied, whatever the row loaded before held.</summary>
+    Private Shared Sub BosSatir(f As Form, grid As String, kosul As String, anahtar As String, kutu As String, kutular As String())
+        Dim g = Bul(Of GridControl)(f, grid)
+        CiftTikla(g, Satir(g, kosul))
+        Assert.Equal(CStr(CType(g.DataSource, DataTable).Select(kosul).Single()(anahtar)), Bul(Of BaseEdit)(f, kutu).Text)
+        Assert.Equal(kutular.Select(Function(k) ""), kutular.Select(Function(k) Bul(Of BaseEdit)(f, k).Text))
+    End Sub
 
     ''' <summary>Asserts the grid shows the row as the database holds it, and gives back the grid's row.</summary>
     Private Shared Function Gosterilen(g As GridControl, tablo As String, id As String) As DataRow

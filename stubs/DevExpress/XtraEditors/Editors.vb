@@ -432,13 +432,15 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
-        ''' <summary>The selected item's index; -1 (or out of range) selects none.</summary>
+        ''' <summary>The selected item's index; -1 (or out of range) selects none. An item is known by
+        ''' its value, so of items with the same value the first is the one selected.</summary>
         Public Property SelectedIndex As Integer
             Get
                 Return _index
             End Get
             Set(i As Integer)
                 _index = If(i >= 0 AndAlso i < Properties.Items.Count, i, -1)
+                If _index >= 0 Then _index = Properties.Items.ToList().FindIndex(Function(it) RepositoryItemLookUpEdit.SameValue(it.Value, Properties.Items(i).Value))
                 MyBase.EditValue = If(_index < 0, Nothing, Properties.Items(_index).Value)
             End Set
         End Property
