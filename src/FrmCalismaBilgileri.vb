@@ -146,6 +146,8 @@ Public Class FrmCalismaBilgileri
                     If txtGirisSaati.Text.Trim = "" Then Msg.Mesaj("Lütfen Giriş Saati Giriniz ...", True) : txtGirisSaati.Focus() : Exit Sub
                     If txtCikisSaati.Text.Trim = "" Then Msg.Mesaj("Lütfen Çıkış Saati Giriniz ...", True) : txtCikisSaati.Focus() : Exit Sub
                     If txtVardiyaKodu.Text.Trim = "" Then Msg.Mesaj("Lütfen Vardiya Kodu Giriniz ...", True) : txtVardiyaKodu.Focus() : Exit Sub
+                    ' The lookup shows no name while no group is chosen (YeniVardiya leaves -1 in it).
+                    If txtVardiyaGrupAdi.Text.Trim = "" Then Msg.Mesaj("Lütfen Grup Adı Seçiniz ...", True) : txtVardiyaGrupAdi.Focus() : Exit Sub
 
                     If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then
 
@@ -297,9 +299,9 @@ Public Class FrmCalismaBilgileri
     Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Try
             txtGrupId.Text = GridViewCalismaSaatleri.GetFocusedRowCellValue("ID")
-            txtGrupAdi.Text = GridViewCalismaSaatleri.GetFocusedRowCellValue("GRUPADI")
-            txtDonemlikCalismaSaati.Text = GridViewCalismaSaatleri.GetFocusedRowCellValue("DONEMCALISMASAAT")
-            txtGunlukCalismaSaati.Text = GridViewCalismaSaatleri.GetFocusedRowCellValue("GUNLUKCALISMASAAT")
+            txtGrupAdi.Text = GridViewCalismaSaatleri.GetFocusedRowCellValue("GRUPADI") & ""
+            txtDonemlikCalismaSaati.Text = GridViewCalismaSaatleri.GetFocusedRowCellValue("DONEMCALISMASAAT") & ""
+            txtGunlukCalismaSaati.Text = GridViewCalismaSaatleri.GetFocusedRowCellValue("GUNLUKCALISMASAAT") & ""
         Catch ex As Exception
 
         End Try
@@ -520,11 +522,11 @@ Public Class FrmCalismaBilgileri
             txtVardiyaGrupAdi.EditValue = GridView1.GetFocusedRowCellValue("GRUPID")
             ' This is the shift's own ID, so a later save updates this row.
             txtCalismaGrupId.Text = GridView1.GetFocusedRowCellValue("ID")
-            txtCalismaGrupAdi.Text = GridView1.GetFocusedRowCellValue("ADI")
-            txtVardiyaKodu.Text = GridView1.GetFocusedRowCellValue("KODU")
-            txtGunDonumu.Text = GridView1.GetFocusedRowCellValue("GUNDON")
-            txtGirisSaati.Text = GridView1.GetFocusedRowCellValue("GIRSAAT")
-            txtCikisSaati.Text = GridView1.GetFocusedRowCellValue("CIKSAAT")
+            txtCalismaGrupAdi.Text = GridView1.GetFocusedRowCellValue("ADI") & ""
+            txtVardiyaKodu.Text = GridView1.GetFocusedRowCellValue("KODU") & ""
+            txtGunDonumu.Text = GridView1.GetFocusedRowCellValue("GUNDON") & ""
+            txtGirisSaati.Text = GridView1.GetFocusedRowCellValue("GIRSAAT") & ""
+            txtCikisSaati.Text = GridView1.GetFocusedRowCellValue("CIKSAAT") & ""
 
         Catch ex As Exception
 

@@ -125,6 +125,8 @@ Public Class FrmCalismaBilgileriTests
                 Assert.Equal({"Lütfen " & adim(1) & " Giriniz ..."}, Bas(form, "btnKaydet"))
                 Doldur(form, adim(0), "08:00")
             Next
+            ' Every box filled but no group chosen in the lookup.
+            Assert.Equal({"Lütfen Grup Adı Seçiniz ..."}, Bas(form, "btnKaydet"))
             Assert.Equal(once, Hepsi())
         Finally
             form.Close()
@@ -145,6 +147,7 @@ Public Class FrmCalismaBilgileriTests
             Assert.Equal({SilSor}, Bas(form, "btnSil", Cevap(DialogResult.Cancel)))
             Sekme(form, 1)
             Doldur(form, "txtCalismaGrupAdi", "İptal", "txtGunDonumu", "06:00", "txtGirisSaati", "08:00", "txtCikisSaati", "16:00", "txtVardiyaKodu", "İP")
+            Bul(Of LookUpEdit)(form, "txtVardiyaGrupAdi").EditValue = CInt(Kayit("SELECT ID FROM TIK_TANCALISMAGRUP WHERE GRUPADI=N'İptal Grubu'"))
             Assert.Equal({Sor}, Bas(form, "btnKaydet", Cevap(DialogResult.Cancel)))
             Assert.Equal(once, Hepsi())
 
