@@ -97,15 +97,15 @@ Public Class FrmPuantaj
 	
 
  CONVERT(VARCHAR, DATEADD(MINUTE, CALISMASURESITOPLAMDK, 0), 108) AS CALISMASURESIGUN,
-                  CONVERT(VARCHAR, DATEADD(ms, ((PAZARMESAIDK) * 1000), 0), 108) AS PAZARMESAISAAT,
-            				    CONVERT(VARCHAR, DATEADD(ms, ((EKSIKSAATDK) * 1000), 0), 108) AS EKSIKSAAT,
-                   CONVERT(VARCHAR, DATEADD(ms, ((FAZLAMESAIDK) * 1000), 0), 108) AS FAZLAMESAISAAT,
-                   CONVERT(VARCHAR, DATEADD(ms, ((RESMITATILDK) * 1000), 0), 108) AS RESMITATILSAAT,
-            	   CONVERT(VARCHAR, DATEADD(ms, ((YILLIKIZINDK) * 1000), 0), 108) AS YILLIKIZINSAAT,
+                  CONVERT(VARCHAR, DATEADD(MINUTE, PAZARMESAIDK, 0), 108) AS PAZARMESAISAAT,
+            				    CONVERT(VARCHAR, DATEADD(MINUTE, EKSIKSAATDK, 0), 108) AS EKSIKSAAT,
+                   CONVERT(VARCHAR, DATEADD(MINUTE, FAZLAMESAIDK, 0), 108) AS FAZLAMESAISAAT,
+                   CONVERT(VARCHAR, DATEADD(MINUTE, RESMITATILDK, 0), 108) AS RESMITATILSAAT,
+            	   CONVERT(VARCHAR, DATEADD(MINUTE, YILLIKIZINDK, 0), 108) AS YILLIKIZINSAAT,
             	    --CONVERT(VARCHAR, DATEADD(ms, (((FAZLAMESAIDK - MAZERETDK)-DEVAMSIZLIKDK) * 1000), 0), 108) AS FAZLAMESAISONUCSAAT,
-            	    CONVERT(VARCHAR, DATEADD(ms, ((MAZERETDK) * 1000), 0), 108) AS MAZERETSAAT,
+            	    CONVERT(VARCHAR, DATEADD(MINUTE, MAZERETDK, 0), 108) AS MAZERETSAAT,
             		 --CONVERT(VARCHAR, DATEADD(ms, ((RAPORDK) * 1000), 0), 108) AS RAPORSAAT,
-            		  CONVERT(VARCHAR, DATEADD(ms, ((DEVAMSIZLIKDK) * 1000), 0), 108) AS DEVAMSIZLIKSAAT
+            		  CONVERT(VARCHAR, DATEADD(MINUTE, DEVAMSIZLIKDK, 0), 108) AS DEVAMSIZLIKSAAT
 
 FROM (
     SELECT PKNO,
@@ -133,7 +133,7 @@ FROM (
  FROM  " + Islemler.IKName + "..TIK_PUANTAJ WITH (NOLOCK)
                     WHERE MONTH(TARIH) = @AY AND YEAR(TARIH) = @YIL GROUP BY PKNO
                    ) ss
-LEFT JOIN OBREDEX_IK..TIK_PERSONEL tp ON ss.PKNO = tp.PERPKNO;"
+LEFT JOIN " + Islemler.IKName + "..TIK_PERSONEL tp ON ss.PKNO = tp.PERPKNO;"
             ' Only the month is taken from txtay and only the year from txtyil, so the rest of
             ' each picked date is ignored. An empty editor converts to the default Date, which
             ' gives month 1 or year 1 and matches no rows.
@@ -172,7 +172,7 @@ LEFT JOIN OBREDEX_IK..TIK_PERSONEL tp ON ss.PKNO = tp.PERPKNO;"
             secSube.DisplayMember = "SIRAD"
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     ''' <summary>
@@ -192,6 +192,7 @@ LEFT JOIN OBREDEX_IK..TIK_PERSONEL tp ON ss.PKNO = tp.PERPKNO;"
         Try
             Dim Export As New ObredexForms.FrmExport(BandedGridView1, "Puantaj Listesi")
             Export.ShowDialog()
+            Export.Dispose()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

@@ -47,7 +47,7 @@ Public Class FrmPuantajTests
             Assert.Equal({"Ahmet Yılmaz", "Merkez Şube", "3", "1", "2", "21:50", "2:15", "0:0", "0:0"},
                          {ahmet("PKNO"), ahmet("SUBE"), ahmet("GUN"), ahmet("RAPOR"), ahmet("CALISILANGUN"), ahmet("CALISMASURE"), ahmet("FAZLAMESAISURE"), ahmet("MAZERETSURE"), ahmet("DEVAMSIZLIKSURE")})
             Assert.Equal({1310L, 135L}, {CLng(veri!CALISMASURESITOPLAMDK), CLng(veri!FAZLAMESAISONUC)})
-            Assert.Equal({"21:50:00", "2:15"}, {veri!CALISMASURESIGUN, veri!FAZLAMESAISONUCSURE})
+            Assert.Equal({"21:50:00", "2:15", "02:15:00"}, {veri!CALISMASURESIGUN, veri!FAZLAMESAISONUCSURE, veri!FAZLAMESAISAAT})
 
             ' Overtime 20 minutes less 60 of excuse and 35 of absence: -75, shown unpadded as "-1:-15".
             Dim ayse = Satir(form, "1002", veri)
@@ -83,6 +83,29 @@ Public Class FrmPuantajTests
             Assert.True(IsDBNull(veri!SUBE))
         Finally
             form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Names_and_branches_come_from_the_HR_database_that_the_settings_name()
+        ' A second HR database of the same schema, where person 2001 works in its branch 1.
+        Const Ik = "OBREDEX_IK2"
+        For Each komut In IO.File.ReadAllText(IO.Path.Combine(Kok(), "src", "Database", "OBREDEX_IK.sql")).Replace("OBREDEX_IK", Ik).Split({vbLf & "GO"}, StringSplitOptions.RemoveEmptyEntries)
+            If komut.Trim() <> "" Then Yaz(komut)
+        Next
+        Yaz($"INSERT INTO {Ik}..TIK_TANSIRKET (SIRAD, SIRDURUM) VALUES (N'İkinci Şube', '1')")
+        Yaz($"INSERT INTO {Ik}..TIK_PERSONEL (PERPKNO, PERADI, PERSOYAD, PERCALISTIGISUBE) VALUES ('2001', N'Zeynep', N'Arslan', 1)")
+        Yaz($"INSERT INTO {Ik}..TIK_PUANTAJ (PKNO, TARIH, CALISMASURESI, GUN, RAPOR) VALUES ('2001', '2031-10-06', '08:00', 1, 0)")
+        Ayarlar()("IKName") = Ik
+        Dim form As Form = Nothing
+        Try
+            form = Getir("10", "2031")
+            Dim veri As DataRow = Nothing
+            Dim zeynep = Satir(form, "2001", veri)
+            Assert.Equal({"Zeynep Arslan", "İkinci Şube", "8:0"}, {zeynep("PKNO"), zeynep("SUBE"), zeynep("CALISMASURE")})
+        Finally
+            Ayarlar()("IKName") = "OBREDEX_IK"
+            form?.Close()
         End Try
     End Sub
 End Class

@@ -12,12 +12,23 @@ Public Module Ortam
     Private Baglanti As String
     Private Sunucu As Process
 
+    ''' <summary>The project's root folder, where SelleRen.sln is.</summary>
+    Public Function Kok() As String
+        Dim klasor As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not IO.File.Exists(IO.Path.Combine(klasor, "SelleRen.sln"))
+            klasor = IO.Path.GetDirectoryName(klasor.TrimEnd("/"c))
+        End While
+        Return klasor
+    End Function
+
+    ''' <summary>The program's My.Settings, which the start reads.</summary>
+    Public Function Ayarlar() As Configuration.SettingsBase
+        Return GetType(SelleRen.Program).Assembly.GetType("SelleRen.My.MySettings").GetProperty("Default").GetValue(Nothing)
+    End Function
+
     Private Sub SunucuBaslat()
         If Baglanti IsNot Nothing Then Return
-        Dim kok As String = AppDomain.CurrentDomain.BaseDirectory
-        While Not IO.File.Exists(IO.Path.Combine(kok, "SelleRen.sln"))
-            kok = IO.Path.GetDirectoryName(kok.TrimEnd("/"c))
-        End While
+        Dim kok As String = Ortam.Kok()
         Dim dll As String = IO.Directory.GetFiles(IO.Path.Combine(kok, "stubs", "SqlServer", "bin"), "SqlServer.dll", IO.SearchOption.AllDirectories).
             OrderByDescending(Function(d) IO.File.GetLastWriteTime(d)).First()
         Dim bilgi As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port 0 --data ""{1}"" --init ""{2}"" --init ""{3}""",
@@ -27,7 +38,7 @@ Public Module Ortam
         Dim satir As String = Sunucu.StandardOutput.ReadLine()
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Sunucu.Kill()
         Baglanti = "Data Source=127.0.0.1," & satir.Substring(satir.LastIndexOf(":"c) + 1) & ";Initial Catalog=OBREDEX_IK;User ID=sa;Password=SelleRen;Encrypt=False"
-        Dim ayarlar As Configuration.SettingsBase = GetType(SelleRen.Program).Assembly.GetType("SelleRen.My.MySettings").GetProperty("Default").GetValue(Nothing)
+        Dim ayarlar = Ortam.Ayarlar()
         ayarlar("Baglanti") = Baglanti
         ayarlar("LayoutPath") = IO.Path.Combine(Klasor, "Layout")
     End Sub
