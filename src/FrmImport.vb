@@ -40,6 +40,7 @@ Public Class FrmImport
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             GridView1.BestFitColumns()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -75,6 +76,7 @@ Public Class FrmImport
             GridView1.ClearColumnsFilter()
             If Msg.Sor(Msg.AskSave, False) = System.Windows.Forms.DialogResult.OK Then
             Else
+                Trans.Rollback() : Baglan.Close()
                 Exit Sub
             End If
 
@@ -256,6 +258,7 @@ Public Class FrmImport
                     Trans.Rollback()
                 Catch
                 End Try
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Hata(ex)
             End Try
         Catch ex As Exception

@@ -267,7 +267,7 @@ Partial Class FrmPersonelGirisCikisList
         'colCikis
         '
         Me.colCikis.Caption = "Çıkış Saati"
-        Me.colCikis.DisplayFormat.FormatString = "d"
+        Me.colCikis.DisplayFormat.FormatString = "T"
         Me.colCikis.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.colCikis.FieldName = "CIKIS"
         Me.colCikis.Name = "colCikis"

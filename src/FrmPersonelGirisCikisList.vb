@@ -75,6 +75,7 @@ SELECT *,CAST(RAPOR AS bit) RAPOR2,CAST(GUN AS bit) GUN2 FROM " + IKName + "..TI
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Me.Msg.Hata(ex)
         End Try
     End Sub
@@ -108,6 +109,7 @@ SELECT *,CAST(RAPOR AS bit) RAPOR2,CAST(GUN AS bit) GUN2 FROM " + IKName + "..TI
         Try
             Dim FrmExport As New ObredexForms.FrmExport(GridPuantaj, "Puantaj Listesi")
             FrmExport.ShowDialog()
+            FrmExport.Dispose()
         Catch ex As Exception
             Me.Msg.Hata(ex)
         End Try
