@@ -307,9 +307,9 @@ Public Class FrmGenelTanimlarTests
     ''' <summary>Double-clicks the row that meets the filter, whose cells but its name are empty: the id box
     ''' takes its key and each named box is emptied, whatever the row loaded before held.</summary>
     Private Shared Sub BosSatir(f As Form, grid As String, kosul As String, anahtar As String, kutu As String, kutular As String())
-        Dim g = Bul(Of GridControl)(f, grid)
-        CiftTikla(g, Satir(g, kosul))
-        Assert.Equal(CStr(CType(g.DataSource, DataTable).Select(kosul).Single()(anahtar)), Bul(Of BaseEdit)(f, kutu).Text)
+        Dim g = Bul(Of GridControl)(f, grid), i = Satir(g, kosul)
+        CiftTikla(g, i)
+        Assert.Equal(CStr(CType(g.DataSource, DataTable).Rows(i)(anahtar)), Bul(Of BaseEdit)(f, kutu).Text)
         Assert.Equal(kutular.Select(Function(k) ""), kutular.Select(Function(k) Bul(Of BaseEdit)(f, k).Text))
     End Sub
 
