@@ -26,7 +26,7 @@ Public Class FrmCalismaBilgileri
     ''' the list settings. Errors are ignored so the form still opens. The grids are not filled
     ''' here.
     ''' </summary>
-    Private Sub FrmCalismaGruplari_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmCalismaBilgileri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             Dim Setting As New Obredex.Editors.SaveRestore(Islemler.LayoutPath, Islemler.KulKod)

@@ -31,7 +31,7 @@ Partial Public Class FrmGenelTanimlar
     ''' layout, then applies the shared list settings. Any exception is shown, and a failure in one
     ''' step leaves every later step in this block undone.
     ''' </summary>
-    Private Sub FrmCalismaGruplari_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmGenelTanimlar_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
 
             Call GetirCalismaGrup()

@@ -41,7 +41,7 @@ Public Class FrmPersonelGirisCikisList
         End Try
     End Sub
 
-    Private Sub btnRefresh_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYenile.ItemClick
+    Private Sub btnYenile_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYenile.ItemClick
         Try
             PuantajListele()
         Catch ex As Exception
@@ -105,7 +105,7 @@ SELECT *,CAST(RAPOR AS bit) RAPOR2,CAST(GUN AS bit) GUN2 FROM " + IKName + "..TI
         End Try
     End Sub
 
-    Private Sub BarButtonItem4_ItemClick_1(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
+    Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
             Dim FrmExport As New ObredexForms.FrmExport(GridPuantaj, "Puantaj Listesi")
             FrmExport.ShowDialog()

@@ -54,7 +54,7 @@ Public Class FrmPuantaj
         End Try
     End Sub
 
-    Private Sub BarEditItem1_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles txtay.ItemClick
+    Private Sub txtay_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles txtay.ItemClick
 
     End Sub
 
