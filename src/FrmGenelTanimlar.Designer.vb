@@ -95,7 +95,7 @@ Partial Class FrmGenelTanimlar
         Me.txtFirmaAdres = New DevExpress.XtraEditors.TextEdit()
         Me.LabelControl11 = New DevExpress.XtraEditors.LabelControl()
         Me.txtFirmaId = New DevExpress.XtraEditors.TextEdit()
-        Me.t = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl47 = New DevExpress.XtraEditors.LabelControl()
         Me.txtFirmaAdi = New DevExpress.XtraEditors.TextEdit()
         Me.tabBordro = New DevExpress.XtraTab.XtraTabPage()
         Me.GridControl7 = New DevExpress.XtraGrid.GridControl()
@@ -942,7 +942,7 @@ Partial Class FrmGenelTanimlar
         Me.GroupControl6.Controls.Add(Me.txtFirmaAdres)
         Me.GroupControl6.Controls.Add(Me.LabelControl11)
         Me.GroupControl6.Controls.Add(Me.txtFirmaId)
-        Me.GroupControl6.Controls.Add(Me.t)
+        Me.GroupControl6.Controls.Add(Me.LabelControl47)
         Me.GroupControl6.Controls.Add(Me.txtFirmaAdi)
         Me.GroupControl6.Dock = System.Windows.Forms.DockStyle.Top
         Me.GroupControl6.Location = New System.Drawing.Point(0, 0)
@@ -1065,13 +1065,13 @@ Partial Class FrmGenelTanimlar
         Me.txtFirmaId.Size = New System.Drawing.Size(171, 20)
         Me.txtFirmaId.TabIndex = 11
         '
-        't
+        'LabelControl47
         '
-        Me.t.Location = New System.Drawing.Point(12, 35)
-        Me.t.Name = "t"
-        Me.t.Size = New System.Drawing.Size(44, 13)
-        Me.t.TabIndex = 8
-        Me.t.Text = "Firma Adı"
+        Me.LabelControl47.Location = New System.Drawing.Point(12, 35)
+        Me.LabelControl47.Name = "LabelControl47"
+        Me.LabelControl47.Size = New System.Drawing.Size(44, 13)
+        Me.LabelControl47.TabIndex = 8
+        Me.LabelControl47.Text = "Firma Adı"
         '
         'txtFirmaAdi
         '

@@ -2,7 +2,7 @@ Partial Class FrmGenelTanimlar
     Inherits DevExpress.XtraEditors.XtraForm
 
     Friend WithEvents txtFirmaId As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents t As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl47 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents txtFirmaAdi As DevExpress.XtraEditors.TextEdit
     Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents txtFirmaIlce As DevExpress.XtraEditors.TextEdit

@@ -214,26 +214,26 @@ Partial Public Class FrmGenelTanimlar
         Try
             ' The match is by the page's Name string, so renaming a tab page in the designer
             ' silently breaks its branch here.
-            Dim ctrl As String = XtraTabControl1.SelectedTabPage.Name
-            If ctrl = tabDepartman.Name Then
+            Dim tabName As String = XtraTabControl1.SelectedTabPage.Name
+            If tabName = tabDepartman.Name Then
                 YeniDepartman()
-            ElseIf ctrl = tabAltDepartman.Name Then
+            ElseIf tabName = tabAltDepartman.Name Then
                 YeniAltDepartman()
-            ElseIf ctrl = tabGorevler.Name Then
+            ElseIf tabName = tabGorevler.Name Then
                 YeniGorev()
-            ElseIf ctrl = tabServisler.Name Then
+            ElseIf tabName = tabServisler.Name Then
                 YeniServis()
-            ElseIf ctrl = tabDurum.Name Then
+            ElseIf tabName = tabDurum.Name Then
                 YeniDurum()
-            ElseIf ctrl = tabFirma.Name Then
+            ElseIf tabName = tabFirma.Name Then
                 YeniFirma()
-            ElseIf ctrl = tabBordro.Name Then
+            ElseIf tabName = tabBordro.Name Then
                 YeniBordro()
-            ElseIf ctrl = tabDonem.Name Then
+            ElseIf tabName = tabDonem.Name Then
                 YeniDonem()
-            ElseIf ctrl = tabKesintiKazanc.Name Then
+            ElseIf tabName = tabKesintiKazanc.Name Then
                 YeniKesinti()
-            ElseIf ctrl = tabTatiller.Name Then
+            ElseIf tabName = tabTatiller.Name Then
                 YeniTatil()
             End If
         Catch ex As Exception

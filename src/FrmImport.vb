@@ -164,22 +164,20 @@ Public Class FrmImport
                     Catch ex As Exception
 
                     End Try
-                    Dim HAFTA As String = ""
+                    Dim MAZERET As String = ""
                     Try
-                        ' This takes the MAZERET grid column and binds it to @MAZERET below. It
-                        ' does not read HafT.
-                        HAFTA = If(GridView1.GetRowCellValue(i, colMazeratMesai) IsNot Nothing AndAlso Not String.IsNullOrEmpty(GridView1.GetRowCellValue(i, colMazeratMesai).ToString()), GridView1.GetRowCellValue(i, colMazeratMesai).ToString(), "")
-                        If HAFTA.Length = 4 Then
-                            HAFTA = "0" & HAFTA
+                        MAZERET = If(GridView1.GetRowCellValue(i, colMazeratMesai) IsNot Nothing AndAlso Not String.IsNullOrEmpty(GridView1.GetRowCellValue(i, colMazeratMesai).ToString()), GridView1.GetRowCellValue(i, colMazeratMesai).ToString(), "")
+                        If MAZERET.Length = 4 Then
+                            MAZERET = "0" & MAZERET
                         End If
                     Catch ex As Exception
 
                     End Try
-                    Dim MAZERET As String = ""
+                    Dim RAPOR As String = ""
                     Try
                         ' RAPOR is stored as a flag: "1" when the cell has any value, ""
                         ' otherwise. The time itself is not kept.
-                        MAZERET = If(GridView1.GetRowCellValue(i, colRapor) IsNot Nothing AndAlso Not String.IsNullOrEmpty(GridView1.GetRowCellValue(i, colRapor).ToString()), "1", "")
+                        RAPOR = If(GridView1.GetRowCellValue(i, colRapor) IsNot Nothing AndAlso Not String.IsNullOrEmpty(GridView1.GetRowCellValue(i, colRapor).ToString()), "1", "")
                     Catch ex As Exception
 
                     End Try
@@ -211,9 +209,9 @@ Public Class FrmImport
                     End Try
                     ' The same user code and timestamp (format yyyyMMdd HH:mm) are written as both
                     ' creator and last modifier, because these rows are always new.
-                    Dim IlkTar As String = KulKod
+                    Dim IlkKulKod As String = KulKod
                     Dim Ilktarihi As String = Now.ToString("yyyyMMdd HH:mm")
-                    Dim SonTar As String = KulKod
+                    Dim SonKulKod As String = KulKod
                     Dim Sontarihi As String = Now.ToString("yyyyMMdd HH:mm")
 
                     ' DEPART is always the literal '1'. The grid's DEPARTMAN value is not stored.
@@ -233,15 +231,15 @@ Public Class FrmImport
                     Commn.Parameters.AddWithValue("@PAZARMESAI", PazarMesai)
                     Commn.Parameters.AddWithValue("@RESMITATIL", ResmiMesai)
                     Commn.Parameters.AddWithValue("@YILLIKIZIN", YillikIzin)
-                    Commn.Parameters.AddWithValue("@MAZERET", HAFTA)
-                    Commn.Parameters.AddWithValue("@RAPOR", MAZERET)
+                    Commn.Parameters.AddWithValue("@MAZERET", MAZERET)
+                    Commn.Parameters.AddWithValue("@RAPOR", RAPOR)
                     Commn.Parameters.AddWithValue("@DEVAMSIZLIK", DEVAMSIZ)
                     Commn.Parameters.AddWithValue("@EKSIKSAAT", EKSIKSAAT)
                     Commn.Parameters.AddWithValue("@GUN", Gun)
                     Commn.Parameters.AddWithValue("@DURUM", DURUM)
                     Commn.Parameters.AddWithValue("@ILKTAR", Ilktarihi)
-                    Commn.Parameters.AddWithValue("@ILKKULKOD", IlkTar)
-                    Commn.Parameters.AddWithValue("@SONKULKOD", SonTar)
+                    Commn.Parameters.AddWithValue("@ILKKULKOD", IlkKulKod)
+                    Commn.Parameters.AddWithValue("@SONKULKOD", SonKulKod)
                     Commn.Parameters.AddWithValue("@SONTAR", Sontarihi)
 
                     Commn.ExecuteNonQuery()
@@ -275,7 +273,7 @@ Public Class FrmImport
                         ' only match when that culture is Turkish, where ToUpper produces the
                         ' dotted İ. Under other cultures no weekend highlighting happens. A
                         ' non-date value throws here, and the exception is ignored.
-                        Dim Gun As String = CDate(e.CellValue).ToString("dddd").ToString.ToUpper()
+                        Dim Gun As String = CDate(e.CellValue).ToString("dddd").ToUpper()
                         Select Case Gun
                             Case "PAZAR"
                                 e.Appearance.BackColor = DevExpress.LookAndFeel.DXSkinColors.FillColors.Danger
@@ -293,8 +291,8 @@ Public Class FrmImport
 
     Private Sub BarButtonItem3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         Try
-            Dim KK As New FrmPuantaj
-            KK.ShowDialog()
+            Dim Puantaj As New FrmPuantaj
+            Puantaj.ShowDialog()
         Catch ex As Exception
         End Try
     End Sub
@@ -313,8 +311,8 @@ Public Class FrmImport
 
     Private Sub BarButtonItem6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem6.ItemClick
         Try
-            Dim KK As New FrmPuantaj
-            KK.ShowDialog()
+            Dim Puantaj As New FrmPuantaj
+            Puantaj.ShowDialog()
         Catch ex As Exception
 
         End Try

@@ -54,11 +54,11 @@ Public Class FrmPersonelGirisCikisList
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
 
-            Dim IzinCeksiKomut As New SqlCommand
-            IzinCeksiKomut.Connection = Baglan
+            Dim PuantajKomut As New SqlCommand
+            PuantajKomut.Connection = Baglan
             ' RAPOR and GUN come back a second time as bit columns, RAPOR2 and GUN2, because the
             ' grid binds Rapor and Gün to those names.
-            IzinCeksiKomut.CommandText = "
+            PuantajKomut.CommandText = "
 DECLARE @AY INT, @YIL INT
             SET @AY = @AyDegeri
             SET @YIL = @YilDegeri
@@ -66,12 +66,12 @@ SELECT *,CAST(RAPOR AS bit) RAPOR2,CAST(GUN AS bit) GUN2 FROM " + IKName + "..TI
             ' The month is sent as text from "MM", and SET converts it into the INT variable, so a
             ' March value gives "03" and @AY becomes 3. An empty editor gives an empty Date, so
             ' "01" and "0001", which match no rows.
-            IzinCeksiKomut.Parameters.AddWithValue("@AyDegeri", CDate(txtay.EditValue).ToString("MM"))
-            IzinCeksiKomut.Parameters.AddWithValue("@YilDegeri", CDate(txtyil.EditValue).ToString("yyyy"))
-            Dim IzinCeksiAdapter As New SqlDataAdapter(IzinCeksiKomut)
-            Dim IzinCeksiTablo As New DataTable
-            IzinCeksiAdapter.Fill(IzinCeksiTablo)
-            GridControlPuantaj.DataSource = IzinCeksiTablo
+            PuantajKomut.Parameters.AddWithValue("@AyDegeri", CDate(txtay.EditValue).ToString("MM"))
+            PuantajKomut.Parameters.AddWithValue("@YilDegeri", CDate(txtyil.EditValue).ToString("yyyy"))
+            Dim PuantajAdapter As New SqlDataAdapter(PuantajKomut)
+            Dim PuantajTablo As New DataTable
+            PuantajAdapter.Fill(PuantajTablo)
+            GridControlPuantaj.DataSource = PuantajTablo
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
@@ -89,8 +89,8 @@ SELECT *,CAST(RAPOR AS bit) RAPOR2,CAST(GUN AS bit) GUN2 FROM " + IKName + "..TI
                         ' The day name comes from the current culture and ToUpper also uses it, so
                         ' "PAZAR" and "CUMARTESİ" (dotted İ) only match when the culture is
                         ' Turkish.
-                        Dim HaftaBasi As String = CDate(e.CellValue).ToString("dddd").ToString().ToUpper()
-                        Select Case HaftaBasi.ToString
+                        Dim Gun As String = CDate(e.CellValue).ToString("dddd").ToUpper()
+                        Select Case Gun
                             Case "PAZAR"
                                 e.Appearance.BackColor = DXSkinColors.FillColors.Danger
                                 e.Appearance.ForeColor = System.Drawing.Color.White
