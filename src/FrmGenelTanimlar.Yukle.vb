@@ -41,10 +41,8 @@ Partial Public Class FrmGenelTanimlar
             ' below. A view left out of both keeps neither its saved layout nor the shared list
             ' settings.
             Dim SaveRestore As SaveRestore = New SaveRestore(LayoutPath, KulKod)
-            SaveRestore.EventObject(GridViewDepartman, MyBase.Name)
-            ' MyBase.Name and Me.Name give the same form name here, so all ten views are
-            ' registered under one name.
-            SaveRestore.EventObject(GridViewAltDepartman, MyBase.Name)
+            SaveRestore.EventObject(GridViewDepartman, Me.Name)
+            SaveRestore.EventObject(GridViewAltDepartman, Me.Name)
             SaveRestore.EventObject(GridViewGorevler, Me.Name)
             SaveRestore.EventObject(GridViewServisler, Me.Name)
             SaveRestore.EventObject(GridViewDurumlar, Me.Name)

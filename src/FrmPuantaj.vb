@@ -21,9 +21,9 @@ Public Class FrmPuantaj
         Try
 
 
-            ' State 1 is ConnectionState.Open. Baglan is shared by every loader on this form, so
-            ' it is closed first to make Open() succeed.
-            If Baglan.State = 1 Then Baglan.Close()
+            ' Baglan is shared by every loader on this form, so it is closed first to make Open()
+            ' succeed.
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
 
             Dim Command As New SqlClient.SqlCommand
@@ -41,7 +41,7 @@ Public Class FrmPuantaj
 
 
             ' This close is needed because SubeGetir opens the same connection again.
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
             ' The saved grid layout is tied to LayoutPath, KulKod and this form's name.
             Dim SaveLayout As New SaveRestore(Islemler.LayoutPath, Islemler.KulKod)
@@ -65,7 +65,7 @@ Public Class FrmPuantaj
     ''' </summary>
     Public Sub GetirPuantaj()
         Try
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
 
             Dim Command As New SqlClient.SqlCommand
@@ -154,7 +154,7 @@ LEFT JOIN " + Islemler.IKName + "..TIK_PERSONEL tp ON ss.PKNO = tp.PERPKNO;"
 
     Public Sub SubeGetir()
         Try
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
 
             Dim Command As New SqlClient.SqlCommand
